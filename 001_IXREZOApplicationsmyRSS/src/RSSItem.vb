@@ -1,0 +1,3 @@
+Public Class RSSItem
+    Public Title, Link, Description, PubDate As String
+End Class
