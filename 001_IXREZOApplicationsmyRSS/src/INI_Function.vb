@@ -1,15 +1,6 @@
 Imports System.Runtime.InteropServices
 
 Module INI_Function
-    ' the declarations; note:'W' for unicode, 'A' for ANSI
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" ( _
-        ByVal lpApplicationName As String, ByVal lpKeyName As String, _
-        ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" ( _
-        ByVal lpApplicationName As String, ByVal lpKeyName As String, _
-        ByVal lpDefault As String, ByVal lpReturnedString As String, _
-        ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-
     Function INIRead( _
             ByVal INIPath As String, _
             ByVal SectionName As String, _
