@@ -3,6 +3,7 @@ Imports System.Linq
 Imports System.Threading
 
 <Assembly: AssemblyFixture(GetType(UiCleanup))>
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' Runs test code on one Windows Forms thread, where the program's default form instances live,
@@ -50,8 +51,15 @@ Public Module Ui
     End Sub
 
     Public Function Reply(ByVal result As DialogResult) As Action(Of Form)
-        Return Sub(f) f.DialogResult = result
+        Return Sub(f)
+                   Dim objText = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                   LastMessage = If(objText Is Nothing, f.Text, CStr(objText.GetValue(f)))
+                   f.DialogResult = result
+               End Sub
     End Function
+
+    ''' <summary>The text of the last message box answered by Reply.</summary>
+    Public LastMessage As String
 
     Private objAnswered As Form
 
@@ -60,9 +68,41 @@ Public Module Ui
         Dim objTop As Form = Application.OpenForms(Application.OpenForms.Count - 1)
         If objTop.Modal AndAlso objTop IsNot objAnswered AndAlso objTop.Visible Then
             objAnswered = objTop
-            objSteps.Dequeue()(objTop)
+            Dim objStep As Action(Of Form) = objSteps.Dequeue()
+            objTop.BeginInvoke(New MethodInvoker(Sub() objStep(objTop)))
         End If
     End Sub
+
+    ''' <summary>Calls one of the form's private event handlers, as the control's event would.</summary>
+    Public Sub Handler(ByVal objForm As Object, ByVal strName As String, ByVal e As EventArgs)
+        objForm.GetType().GetMethod(strName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(objForm, {objForm, e})
+    End Sub
+
+    ''' <summary>Keeps the window responsive until the condition holds, or fails after ten seconds.</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim dtEnd As Date = Now.AddSeconds(10)
+        While Not condition()
+            If Now > dtEnd Then Throw New TimeoutException("condition not met")
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>Writes an RSS 2.0 feed file in the test folder and gives its path; each item is title, link, description, date.</summary>
+    Public Function Feed(ByVal strFile As String, ByVal strTitle As String, ByVal strDescription As String, ParamArray items()() As String) As String
+        Dim strXml As String = "<rss version=""2.0""><channel><title>" & strTitle & "</title><description>" & strDescription & "</description><pubDate>Mon, 14 Dec 2026 10:00:00 GMT</pubDate>"
+        For Each item In items
+            strXml &= "<item>" & If(item.Length > 0, "<title>" & item(0) & "</title><link>" & item(1) & "</link><description>" & item(2) & "</description><pubDate>" & item(3) & "</pubDate>", "") & "</item>"
+        Next
+        Directory.CreateDirectory(Path.Combine(Folder, "feeds"))
+        Dim strPath As String = Path.Combine(Folder, "feeds", strFile)
+        File.WriteAllText(strPath, strXml & "</channel></rss>")
+        Return strPath
+    End Function
+
+    Public Function Ini(ByVal strFile As String) As String
+        Return File.ReadAllText(Path.Combine(Folder, strFile))
+    End Function
 
     Friend ReadOnly Property Forms As IXREZO.Applications.myRSS.My.MyProject.MyForms
         Get
@@ -76,6 +116,7 @@ Public Module Ui
             If Not strShipped.ContainsKey(strName) Then strShipped(strName) = File.ReadAllText(Path.Combine(Folder, strName))
             File.WriteAllText(Path.Combine(Folder, strName), strShipped(strName))
         Next
+        If Directory.Exists(Path.Combine(Folder, "XML")) Then Directory.Delete(Path.Combine(Folder, "XML"), True)
         If strIndex IsNot Nothing Then File.AppendAllText(Path.Combine(Folder, "Index.ini"), strIndex)
         Forms.MainForm = Nothing
         Forms.MainForm.Show()

@@ -44,7 +44,7 @@ Partial Public Class MainForm
         End If
 
         objUpdate.Text = "Updating feeds...Please wait a few moments... "
-        objUpdate.Image = Image.FromFile(Application.StartupPath & "\images\loading.gif")
+        objUpdate.Image = Image.FromFile(Application.StartupPath & "/images/loading.gif")
         objUpdate.Visible = True
 
         strErrors(0) = ""
@@ -119,13 +119,13 @@ Partial Public Class MainForm
 
         If strErrors(0) = "" And strErrors(1) = "" And strErrors(2) = "" Then
             objUpdate.Text = "Updated all feeds with no errors. "
-            objUpdate.Image = Image.FromFile(Application.StartupPath & "\images\accept.png")
+            objUpdate.Image = Image.FromFile(Application.StartupPath & "/images/accept.png")
         Else
             If strErrors(0) <> "" Then strTempDump = strTempDump & "The following feeds failed to download: " & vbNewLine & strErrors(0)
             If strErrors(1) <> "" Then strTempDump = strTempDump & "The following feeds failed to be deleted: " & vbNewLine & strErrors(1)
             If strErrors(2) <> "" Then strTempDump = strTempDump & "The following feeds failed to be moved: " & vbNewLine & strErrors(2)
             objUpdate.Text = "Unknown error, not all feeds are updated. "
-            objUpdate.Image = Image.FromFile(Application.StartupPath & "\images\delete.png")
+            objUpdate.Image = Image.FromFile(Application.StartupPath & "/images/delete.png")
         End If
 
         bolUpdateFeeds = False
@@ -135,7 +135,7 @@ Partial Public Class MainForm
     Public Sub UpdateFeed()
 
         objUpdate.Text = "Updating feed...Please wait a few moments... "
-        objUpdate.Image = Image.FromFile(Application.StartupPath & "\images\loading.gif")
+        objUpdate.Image = Image.FromFile(Application.StartupPath & "/images/loading.gif")
         objUpdate.Visible = True
 
         strErrors(0) = ""
@@ -191,13 +191,13 @@ Partial Public Class MainForm
 
         If strErrors(0) = "" And strErrors(1) = "" And strErrors(2) = "" Then
             objUpdate.Text = "Updated feed with no errors. "
-            objUpdate.Image = Image.FromFile(Application.StartupPath & "\images\accept.png")
+            objUpdate.Image = Image.FromFile(Application.StartupPath & "/images/accept.png")
         Else
             If strErrors(0) <> "" Then strTempDump = strTempDump & "The following feeds failed to download: " & vbNewLine & strErrors(0)
             If strErrors(1) <> "" Then strTempDump = strTempDump & "The following feeds failed to be deleted: " & vbNewLine & strErrors(1)
             If strErrors(2) <> "" Then strTempDump = strTempDump & "The following feeds failed to be moved: " & vbNewLine & strErrors(2)
             objUpdate.Text = "Unknown error, feed has not been updated. "
-            objUpdate.Image = Image.FromFile(Application.StartupPath & "\images\delete.png")
+            objUpdate.Image = Image.FromFile(Application.StartupPath & "/images/delete.png")
         End If
 
     End Sub
