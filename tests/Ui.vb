@@ -12,6 +12,7 @@ Imports System.Threading
 Public Module Ui
     Public ReadOnly Folder As String = Application.StartupPath
     Private objHost As Control
+    Public objThread As Thread
     Private ReadOnly objSteps As New Queue(Of Action(Of Form))
     Private WithEvents tmrAnswer As System.Windows.Forms.Timer
     Private ReadOnly strShipped As New Dictionary(Of String, String)
@@ -19,16 +20,16 @@ Public Module Ui
     Public Sub Run(ByVal action As Action)
         If objHost Is Nothing Then
             Dim objReady As New ManualResetEvent(False)
-            Dim t As New Thread(Sub()
+            objThread = New Thread(Sub()
                                     objHost = New Control
                                     objHost.CreateControl()
                                     tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 150, .Enabled = True}
                                     objReady.Set()
                                     Application.Run()
                                 End Sub)
-            t.IsBackground = True
-            t.SetApartmentState(ApartmentState.STA)
-            t.Start()
+            objThread.IsBackground = True
+            objThread.SetApartmentState(ApartmentState.STA)
+            objThread.Start()
             objReady.WaitOne()
         End If
         Dim objError As Exception = Nothing
@@ -133,7 +134,9 @@ Public Class UiCleanup
                 For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToArray()
                     objForm.Dispose()
                 Next
+                Application.ExitThread()
             End Sub)
+        objThread.Join()
         GC.Collect()
         GC.WaitForPendingFinalizers()
     End Sub

@@ -380,7 +380,7 @@ Partial Public Class MainForm
     Private Sub RemoveLink()
         On Error Resume Next
         Dim CurrentItem As ListViewItem
-        For Each CurrentItem In objLinksView.Items
+        For Each CurrentItem In objLinksView.Items.Cast(Of ListViewItem).ToArray()
             If CurrentItem.Checked = True Then
                 INIDelete(Application.StartupPath & "\Links.ini", CurrentItem.Text)
                 CurrentItem.Remove()
@@ -390,6 +390,7 @@ Partial Public Class MainForm
 
     Private Sub LoadLinks()
         objLinksView.View = View.Details
+        objLinksView.Columns.Clear()
         objLinksView.Columns.Add("Title", 250, HorizontalAlignment.Left)
         objLinksView.Columns.Add("Address", 0, HorizontalAlignment.Left)
         objLinksView.Items.Clear()
