@@ -15,7 +15,6 @@ Public Module Ui
     Public objThread As Thread
     Private ReadOnly objSteps As New Queue(Of Action(Of Form))
     Private WithEvents tmrAnswer As System.Windows.Forms.Timer
-    Private ReadOnly strShipped As New Dictionary(Of String, String)
 
     Public Sub Run(ByVal action As Action)
         If objHost Is Nothing Then
@@ -65,11 +64,12 @@ Public Module Ui
     Private objAnswered As Form
 
     Private Sub tmrAnswer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrAnswer.Tick
-        If objSteps.Count = 0 OrElse Application.OpenForms.Count = 0 Then Exit Sub
+        If Application.OpenForms.Count = 0 Then Exit Sub
         Dim objTop As Form = Application.OpenForms(Application.OpenForms.Count - 1)
         If objTop.Modal AndAlso objTop IsNot objAnswered AndAlso objTop.Visible Then
             objAnswered = objTop
-            Dim objStep As Action(Of Form) = objSteps.Dequeue()
+            'A window that no step expects is cancelled, so the test fails instead of hanging
+            Dim objStep As Action(Of Form) = If(objSteps.Count = 0, Reply(DialogResult.Cancel), objSteps.Dequeue())
             objTop.BeginInvoke(New MethodInvoker(Sub() objStep(objTop)))
         End If
     End Sub
@@ -114,8 +114,7 @@ Public Module Ui
     ''' <summary>Puts back the shipped data files, with the given Index.ini, and shows a new main form.</summary>
     Friend Function Start(Optional ByVal strIndex As String = Nothing) As MainForm
         For Each strName In {"Config.ini", "Index.ini", "Links.ini"}
-            If Not strShipped.ContainsKey(strName) Then strShipped(strName) = File.ReadAllText(Path.Combine(Folder, strName))
-            File.WriteAllText(Path.Combine(Folder, strName), strShipped(strName))
+            File.Copy(Path.Combine(Folder, "shipped", strName), Path.Combine(Folder, strName), True)
         Next
         If Directory.Exists(Path.Combine(Folder, "XML")) Then Directory.Delete(Path.Combine(Folder, "XML"), True)
         If strIndex IsNot Nothing Then File.AppendAllText(Path.Combine(Folder, "Index.ini"), strIndex)
@@ -141,3 +140,14 @@ Public Class UiCleanup
         GC.WaitForPendingFinalizers()
     End Sub
 End Class
+
+''' <summary>
+''' Runs the tests, then leaves at once with their result: Mono can fail an assertion while it
+''' aborts the Windows Forms threads at a normal shutdown.
+''' </summary>
+Public Module Program
+    Public Function Main(ByVal args As String()) As Integer
+        Environment.Exit(Xunit.Runner.InProc.SystemConsole.ConsoleRunner.Run(args).GetAwaiter().GetResult())
+        Return 1
+    End Function
+End Module

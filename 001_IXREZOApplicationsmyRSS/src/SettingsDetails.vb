@@ -22,7 +22,7 @@ Public Class SettingsDetails
                 Dim regKey As RegistryKey
                 ' The machine-wide Run key is tried first. If that open or write throws, the
                 ' per-user Run key is tried instead.
-                regKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                regKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                 regKey.SetValue("CKRss", Application.ExecutablePath)
                 ' The INI flag is written only after a registry write succeeds, so it tracks
                 ' whether the entry was added.
@@ -31,7 +31,7 @@ Public Class SettingsDetails
             Catch
                 Try
                     Dim regKey As RegistryKey
-                    regKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                    regKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                     regKey.SetValue("CKRss", Application.ExecutablePath)
                     INI_Function.INIWrite(Application.StartupPath + "\Config.ini", "Config", "Startup", "1")
 
@@ -45,7 +45,7 @@ Public Class SettingsDetails
         If chkOnStartup.Checked = False And INI_Function.INIRead(Application.StartupPath + "\Config.ini", "Config", "Startup", "Unknown") = "1" Then
             Try
                 Dim regKey As RegistryKey
-                regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
+                regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
                 ' DeleteValue throws if the value is absent here, which sends control to the
                 ' per-user key.
                 regKey.DeleteValue("CKRss")
@@ -54,7 +54,7 @@ Public Class SettingsDetails
             Catch ex As Exception
                 Try
                     Dim regKey As RegistryKey
-                    regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run\", True)
+                    regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
                     regKey.DeleteValue("CKRss")
                     INI_Function.INIWrite(Application.StartupPath + "\Config.ini", "Config", "Startup", "0")
                 Catch
