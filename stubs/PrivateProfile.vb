@@ -1,6 +1,5 @@
 ' Stand-in for Windows' private-profile (INI) functions in kernel32, which Mono cannot call: the same
 ' calls, reading and writing the INI file directly.
-Imports System.Collections.Generic
 
 Public Module PrivateProfile
 

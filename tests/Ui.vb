@@ -1,5 +1,3 @@
-Imports System.Collections.Generic
-Imports System.Linq
 Imports System.Threading
 
 <Assembly: AssemblyFixture(GetType(UiCleanup))>
