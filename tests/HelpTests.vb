@@ -15,7 +15,7 @@ Public Class HelpTests
                 INIWrite(Path.Combine(Folder, "Links.ini"), "Good read", "Address", "http://127.0.0.1/good")
                 Dim strFiles() As String = {"Config.ini", "Index.ini", "Links.ini"}
                 Dim strBefore = strFiles.Select(Function(n) Ini(n)).ToArray()
-                Dim strZip As String = Path.Combine(Folder, "feeds", "backup.zip")
+                Dim strZip As String = Path.Combine(Folder, "backup.zip")
                 File.Delete(strZip)
                 Answer(Sub(d) Choose(f.objSaveFileDialog, strZip), Reply(DialogResult.OK))
                 f.mnuBackup.PerformClick()
