@@ -11,4 +11,22 @@ Public Class StartTests
                 Assert.Equal("News List:", f.objTabFeed.Text)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub UpdateAtStartUpdatesEveryFeedAndWritesNoEmptySection()
+        Run(Sub()
+                Start()
+                INIWrite(Path.Combine(Folder, "Config.ini"), "Config", "UpdateFeedsOnLoad", "1")
+                For Each strName In {"One", "Two", "Three"}
+                    File.AppendAllText(Path.Combine(Folder, "Index.ini"), "[" & strName & "]" & vbLf & "Feed_Url=" & Feed(strName & ".xml", strName, "") & vbLf)
+                Next
+                Forms.MainForm = Nothing
+                Dim f As MainForm = Forms.MainForm
+                f.Show()
+                WaitFor(Function() f.objUpdate.Text.StartsWith("Updated") OrElse f.objUpdate.Text.StartsWith("Unknown"))
+                Assert.DoesNotContain("[]", Ini("Index.ini"))
+                Assert.Equal("Updated all feeds with no errors. ", f.objUpdate.Text)
+                Assert.Equal({"One", "Three", "Two"}, f.objFeedsList.Items.Cast(Of String))
+            End Sub)
+    End Sub
 End Class

@@ -53,6 +53,7 @@ Partial Public Class MainForm
 
         Dim strAllFeeds As String()
         Dim strTempServerAddress As String
+        Dim i As Integer, strValue As String
 
         Dim dtDate As Date = New Date(Now.Year, Now.Month, Now.Day, Now.Hour, Now.Minute, Now.Second)
 
