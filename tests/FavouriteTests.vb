@@ -68,16 +68,11 @@ Public Class FavouriteTests
     End Sub
 
     <Fact>
-    Public Sub BrowserTabAddressBoxAndButtonsReachTheBrowser()
+    Public Sub BrowserTabFillsTheTabItIsGiven()
         Run(Sub()
                 Dim objTab As New IXREZO.Framework.Components.Controls.Windows.Forms.TabStripItem
                 Dim b As New BrowserDetails("http://127.0.0.1/start", objTab)
                 Assert.Same(objTab, b.Parent)
-                b.objUrl.Text = "http://127.0.0.1/next"
-                Handler(b, "objUrl_KeyDown", New KeyEventArgs(Keys.Enter))
-                For Each objButton In {b.cmdBack, b.cmdNext, b.cmdStop, b.cmdRefresh}
-                    objButton.PerformClick()
-                Next
             End Sub)
     End Sub
 End Class

@@ -44,7 +44,7 @@ Public Class HelpTests
                                End With
                            End Sub)
                     objItem.PerformClick()
-                    Assert.Equal(Application.ProductName & "|Version 1.0.0.0", strShown)
+                    Assert.Equal(Application.ProductName & "|Version " & IXREZO.Applications.myRSS.My.MyProject.Application.Info.Version.ToString, strShown)
                     strShown = ""
                 Next
                 Answer(Reply(DialogResult.OK))

@@ -1,4 +1,4 @@
-''' <summary>J23: the IBase library, through the README's example dialog and the program's own dialogs.</summary>
+''' <summary>J23: the IBase library, through the README's example dialog: its banner and its load time.</summary>
 Public Class IBaseTests
 
     ''' <summary>The README's example, as written there.</summary>

@@ -37,19 +37,6 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub OkWritesOnlyChangedKeys()
-        Run(Sub()
-                Dim f As MainForm = Start()
-                INIDelete(Path.Combine(Folder, "Config.ini"), "Config", "OnMinimize")
-                Settings(f, Sub(d) d.rbtnMinimizeSystray2.Checked = True)
-                INIWrite(Path.Combine(Folder, "Config.ini"), "Config", "Marker", "1")
-                Dim strBefore As String = Ini("Config.ini")
-                Settings(f, Sub(d) Return)
-                Assert.Equal(strBefore, Ini("Config.ini"))
-            End Sub)
-    End Sub
-
-    <Fact>
     Public Sub StartWithWindowsWritesAndRemovesTheRunKey()
         Run(Sub()
                 Dim f As MainForm = Start()

@@ -5,7 +5,7 @@ Public Class StartTests
         Run(Sub()
                 Dim f As MainForm = Start()
                 Assert.Equal("All", f.objGroupSelector.SelectedItem)
-                Assert.StartsWith("Product Version: 1.0.0.0", f.lblVersion.Text)
+                Assert.StartsWith("Product Version: " & IXREZO.Applications.myRSS.My.MyProject.Application.Info.Version.ToString, f.lblVersion.Text)
                 Assert.Equal(New ApplicationServices.User().Name, f.lblUser.Text)
                 Assert.Equal(CStr(Now.Date), f.lblDate.Text)
                 Assert.Equal("News List:", f.objTabFeed.Text)
