@@ -1,6 +1,8 @@
 Option Compare Text
 
 Public Class EditGroupDetails
+    Dim i As Integer
+    Dim sValue As String
 
     Private Sub EditGroupDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         For Each objGroup As Object In MainForm.objGroupSelector.Items
@@ -27,21 +29,32 @@ Public Class EditGroupDetails
         End If
 
         Dim sOld As String = CStr(cboGroup.SelectedItem)
-        Dim sKeys() As String = INIRead(MainForm.strPath, "MadeGroups").Split(ChrW(0))
-        For Each sKey As String In sKeys
-            If sKey <> "" AndAlso INIRead(MainForm.strPath, "MadeGroups", sKey) = sOld Then INIDelete(MainForm.strPath, "MadeGroups", sKey)
-        Next
-        INIWrite(MainForm.strPath, "MadeGroups", txtName.Text, txtName.Text)
+        i = 0
 
-        'Every feed of the old group follows it to the new name
-        For Each sFeed As String In INIRead(MainForm.strPath).Split(ChrW(0))
-            If sFeed <> "" AndAlso sFeed <> "MadeGroups" AndAlso INIRead(MainForm.strPath, sFeed, "Group") = sOld Then
-                INIWrite(MainForm.strPath, sFeed, "Group", txtName.Text)
-            End If
-        Next
+        MainForm.IniWriteable()
 
-        MainForm.RefreshCombo()
-        MessageBox.Show("Renamed group " & sOld & " to " & txtName.Text & ", successfully.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Me.Close()
+        If MainForm.objNull = True Then
+            sValue = INIRead(MainForm.strPath, "MadeGroups")
+            sValue = sValue.Replace(Chr(0), "|"c)
+            Dim sArr() As String = sValue.Split("|"c)
+
+            Do Until sArr(i) = Nothing
+                sValue = INIRead(MainForm.strPath, "MadeGroups", sArr(i))
+                If sValue = sOld Then INIDelete(MainForm.strPath, "MadeGroups", sArr(i))
+                i += 1
+            Loop
+            INIWrite(MainForm.strPath, "MadeGroups", txtName.Text, txtName.Text)
+
+            'Every feed of the old group follows it to the new name
+            For Each sFeed As String In INIRead(MainForm.strPath).Split(ChrW(0))
+                If sFeed <> "" AndAlso sFeed <> "MadeGroups" AndAlso INIRead(MainForm.strPath, sFeed, "Group") = sOld Then
+                    INIWrite(MainForm.strPath, sFeed, "Group", txtName.Text)
+                End If
+            Next
+
+            MainForm.RefreshCombo()
+            MessageBox.Show("Renamed group " & sOld & " to " & txtName.Text & ", successfully.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        End If
     End Sub
 End Class

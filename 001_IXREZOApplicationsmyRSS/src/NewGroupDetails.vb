@@ -8,9 +8,13 @@ Public Class NewGroupDetails
             Exit Sub
         End If
 
-        INIWrite(MainForm.strPath, "MadeGroups", txtName.Text, txtName.Text)
-        MainForm.RefreshCombo()
-        MessageBox.Show("Created group " & txtName.Text & ", successfully.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Me.Close()
+        MainForm.IniWriteable()
+
+        If MainForm.objNull = True Then
+            INIWrite(MainForm.strPath, "MadeGroups", txtName.Text, txtName.Text)
+            MainForm.RefreshCombo()
+            MessageBox.Show("Created group " & txtName.Text & ", successfully.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        End If
     End Sub
 End Class
