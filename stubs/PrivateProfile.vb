@@ -76,7 +76,8 @@ Public Module PrivateProfile
 
     ''' <summary>
     ''' Sets or appends the value; a Nothing value deletes the key and a Nothing key the section. A new
-    ''' section goes to the end of the file, which is made when missing.
+    ''' section goes to the end of the file, which is made when missing. Returns 0, writing nothing, when
+    ''' the file cannot be written.
     ''' </summary>
     Public Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
         If lpApplicationName Is Nothing Then Return 1
@@ -103,7 +104,13 @@ Public Module PrivateProfile
                 lines.Insert(bodyEnd, lpKeyName & "=" & lpString)
             End If
         End If
-        File.WriteAllLines(lpFileName, lines.ToArray())
+        Try
+            File.WriteAllLines(lpFileName, lines.ToArray())
+        Catch ex As IOException
+            Return 0
+        Catch ex As UnauthorizedAccessException
+            Return 0
+        End Try
         Return 1
     End Function
 
