@@ -95,13 +95,14 @@ Public Class FeedTests
     <Fact>
     Public Sub ClickingANewsItemWritesTempRssHtml()
         Run(Sub()
+                Feed("alpha.xml", "Alpha News", "Alpha desc", {"First story", "http://127.0.0.1/first", "&lt;b&gt;First&lt;/b&gt; body", "Mon, 14 Dec 2026 09:00:00 GMT"})
                 Dim f As MainForm = Start()
                 AddByMenu(f, strAlpha, "", Reply(DialogResult.OK))
                 Click(f, "Alpha News")
                 f.objNewsList.Items(0).Selected = True
                 Handler(f, "objNewsList_Click", EventArgs.Empty)
                 Dim strHtml As String = Ini("TempRss.html")
-                For Each strPart In {"First story", "Mon, 14 Dec 2026 09:00:00 GMT", "First body", "href=""http://127.0.0.1/first""", "rss://http://127.0.0.1/first"}
+                For Each strPart In {"First story", "Mon, 14 Dec 2026 09:00:00 GMT", "&lt;b&gt;First&lt;/b&gt; body", "href=""http://127.0.0.1/first""", "rss://http://127.0.0.1/first"}
                     Assert.Contains(strPart, strHtml)
                 Next
             End Sub)

@@ -410,8 +410,9 @@ Partial Public Class MainForm
                 Dim strHtmlLink As String = WebUtility.HtmlEncode(objRSSItem.Link)
                 Dim strHtmlTitle As String = WebUtility.HtmlEncode(objRSSItem.Title)
                 Dim strHtmlDate As String = WebUtility.HtmlEncode(objRSSItem.PubDate)
+                Dim strHtmlDescription As String = WebUtility.HtmlEncode(objRSSItem.Description)
 
-                objBind.SubItems.Add("<table width='100%'><tr><td><b><font face='Tahoma' size='2'><img src='images\email.gif'> <a href=""" & strHtmlLink & """>" & strHtmlTitle & "</a></b></font><font face='Tahoma' size='2'> <img src='images\date.gif'> " & strHtmlDate & "</td></tr></table><br><h7><font face='Tahoma' size='2'>" & objRSSItem.Description & "</h7><br><br><a href=""" & strHtmlLink & """>" & "[Read More...]" & "</a> <Font size=2><a href=""rss://" & strHtmlLink & """>" & "[Add to favorites]" & "</a></font><br>")
+                objBind.SubItems.Add("<table width='100%'><tr><td><b><font face='Tahoma' size='2'><img src='images\email.gif'> <a href=""" & strHtmlLink & """>" & strHtmlTitle & "</a></b></font><font face='Tahoma' size='2'> <img src='images\date.gif'> " & strHtmlDate & "</td></tr></table><br><h7><font face='Tahoma' size='2'>" & strHtmlDescription & "</h7><br><br><a href=""" & strHtmlLink & """>" & "[Read More...]" & "</a> <Font size=2><a href=""rss://" & strHtmlLink & """>" & "[Add to favorites]" & "</a></font><br>")
 
                 Dim strDate As String
                 Try

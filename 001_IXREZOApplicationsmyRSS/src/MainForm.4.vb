@@ -347,6 +347,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub objNewsList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles objNewsList.Click
+        If objNewsList.SelectedItems.Count = 0 Then Exit Sub
         Dim objFile As New FileStream(Application.StartupPath & "\TempRss.html", FileMode.Create, FileAccess.Write)
         Dim objWriter As New StreamWriter(objFile, System.Text.Encoding.UTF8)
         objWriter.WriteLine(objNewsList.SelectedItems.Item(0).SubItems(2).Text)
