@@ -121,6 +121,11 @@ Public Class FeedTests
                 Assert.NotEqual("old", INIRead(f.strPath, "Alpha News", "Last_Check"))
                 Assert.Equal("Second story", f.objNewsList.Items(0).Text)
                 Assert.Equal("Updated feed with no errors. ", f.objUpdate.Text)
+
+                INIWrite(f.strPath, "Alpha News", "Feed_Url", Path.Combine(Folder, "feeds", "none.xml"))
+                f.mnuCheckFeed.PerformClick()
+                Assert.Equal("Unknown error, feed has not been updated. ", f.objUpdate.Text)
+                Assert.Contains("Second story", File.ReadAllText(Path.Combine(Folder, "XML", "Alpha News.xml")))
             End Sub)
     End Sub
 
@@ -129,10 +134,15 @@ Public Class FeedTests
         Run(Sub()
                 Dim f As MainForm = Start("[Broken]" & vbLf & "Feed_Url=" & Path.Combine(Folder, "feeds", "none.xml") & vbLf)
                 AddByMenu(f, strAlpha, "", Reply(DialogResult.OK))
+                File.Copy(strAlpha, Path.Combine(Folder, "XML", "Broken.xml"))
                 Feed("alpha.xml", "Alpha News", "Alpha desc", {"Third story", "http://127.0.0.1/third", "Third body", "Tue, 15 Dec 2026 09:00:00 GMT"})
+                Dim objThreads As New List(Of Threading.Thread)
+                AddHandler f.objUpdate.TextChanged, Sub() objThreads.Add(Threading.Thread.CurrentThread)
                 f.mnuCheckAllFeeds.PerformClick()
                 WaitFor(Function() f.objUpdate.Text.StartsWith("Unknown error"))
+                Assert.All(objThreads, Sub(t) Assert.Same(objThread, t))
                 Assert.Contains("Third story", File.ReadAllText(Path.Combine(Folder, "XML", "Alpha News.xml")))
+                Assert.Contains("First story", File.ReadAllText(Path.Combine(Folder, "XML", "Broken.xml")))
                 Assert.Contains("The following feeds failed to download: " & vbNewLine & "Broken", f.strTempDump)
                 Assert.Equal(2, f.objFeedsList.Items.Count)
                 Answer(Reply(DialogResult.OK))

@@ -34,7 +34,10 @@ Partial Public Class MainForm
     End Sub
 
     Public Sub UpdateFeeds()
-
+        If Me.InvokeRequired Then
+            Me.Invoke(New UpdateFeedsDelegate(AddressOf UpdateFeeds))
+            Exit Sub
+        End If
 
         If bolUpdateFeeds = True Then
             MessageBox.Show("There is already an update in progress")
@@ -79,16 +82,18 @@ Partial Public Class MainForm
             End If
 
             'Download the feed.
+            Dim bolDownloaded As Boolean = True
             Try
                 objWebClient.DownloadFile(strValue, Application.StartupPath & "\XML\" & strAllFeeds(i) & ".xml" & ".new")
             Catch ex As Exception
+                bolDownloaded = False
                 strErrors(0) = strErrors(0) & strAllFeeds(i) & vbNewLine
             End Try
 
 
             'Delete if it's already downloaded
             Try
-                File.Delete(Application.StartupPath & "\XML\" & strAllFeeds(i) & ".xml")
+                If bolDownloaded Then File.Delete(Application.StartupPath & "\XML\" & strAllFeeds(i) & ".xml")
             Catch ex As Exception
                 strErrors(1) = strErrors(1) & strAllFeeds(i) & vbNewLine
             End Try
@@ -157,16 +162,18 @@ Partial Public Class MainForm
         End If
 
         'Download the feed.
+        Dim bolDownloaded As Boolean = True
         Try
             objWebClient.DownloadFile(strValue, Application.StartupPath & "\XML\" & objFeedsList.SelectedItem & ".xml" & ".new")
         Catch ex As Exception
+            bolDownloaded = False
             strErrors(0) = strErrors(0) & objFeedsList.SelectedItem & vbNewLine
         End Try
 
 
         'Delete if it's already downloaded
         Try
-            File.Delete(Application.StartupPath & "\XML\" & objFeedsList.SelectedItem & ".xml")
+            If bolDownloaded Then File.Delete(Application.StartupPath & "\XML\" & objFeedsList.SelectedItem & ".xml")
         Catch ex As Exception
             strErrors(1) = strErrors(1) & objFeedsList.SelectedItem & vbNewLine
         End Try
