@@ -18,6 +18,7 @@ Public Class HelpTests
                 Dim strZip As String = Path.Combine(Folder, "backup.zip")
                 File.Delete(strZip)
                 Answer(Sub(d) Choose(f.objSaveFileDialog, strZip), Reply(DialogResult.OK))
+                Directory.SetCurrentDirectory(Path.GetTempPath())
                 f.mnuBackup.PerformClick()
                 Assert.True(File.Exists(strZip))
 
@@ -27,6 +28,12 @@ Public Class HelpTests
                 Answer(Sub(d) Choose(f.objOpenFileDialog, strZip), Reply(DialogResult.No))
                 f.mnuRestoreBackup.PerformClick()
                 Assert.Contains("Do you want to update all feeds?", LastMessage)
+                Assert.Equal(strBefore, strFiles.Select(Function(n) Ini(n)).ToArray())
+
+                File.WriteAllText(Path.Combine(Folder, "broken.zip"), "not a zip")
+                Answer(Sub(d) Choose(f.objOpenFileDialog, Path.Combine(Folder, "broken.zip")), Reply(DialogResult.OK))
+                f.mnuRestoreBackup.PerformClick()
+                Assert.Equal("Unknown error while restoring the backup.", LastMessage)
                 Assert.Equal(strBefore, strFiles.Select(Function(n) Ini(n)).ToArray())
             End Sub)
     End Sub

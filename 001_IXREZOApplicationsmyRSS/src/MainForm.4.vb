@@ -498,6 +498,8 @@ Partial Public Class MainForm
                 File.Delete(Application.StartupPath & "\QuickRSS Backup.zip")
             End If
 
+            ChDir(Application.StartupPath)
+
             Wunnell.IO.Compression.Zip.CompressFiles(FileArray, Application.StartupPath & "\QuickRSS Backup.zip")
 
             objSaveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)

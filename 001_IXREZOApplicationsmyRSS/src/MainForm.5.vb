@@ -26,11 +26,13 @@ Partial Public Class MainForm
         If objOpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 If File.Exists(Application.StartupPath & "\QuickRSS Backup.zip") Then File.Delete(Application.StartupPath & "\QuickRSS Backup.zip")
+
+                File.Copy(objOpenFileDialog.FileName, Application.StartupPath & "\QuickRSS Backup.zip")
+                System.IO.Compression.ZipFile.OpenRead(Application.StartupPath & "\QuickRSS Backup.zip").Dispose()
+
                 If File.Exists(Application.StartupPath & "\Links.ini") Then File.Delete(Application.StartupPath & "\Links.ini")
                 If File.Exists(Application.StartupPath & "\Index.ini") Then File.Delete(Application.StartupPath & "\Index.ini")
                 If File.Exists(Application.StartupPath & "\Config.ini") Then File.Delete(Application.StartupPath & "\Config.ini")
-
-                File.Copy(objOpenFileDialog.FileName, Application.StartupPath & "\QuickRSS Backup.zip")
 
                 Zip.ExtractAllEntries(Application.StartupPath & "\QuickRSS Backup.zip", Application.StartupPath, Zip.PathType.Relative, False, False)
 
