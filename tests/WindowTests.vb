@@ -88,6 +88,16 @@ Public Class WindowTests
                 Handler(f, "tmrUpdateFeeds_Tick", EventArgs.Empty)
                 Assert.Equal(20, objCount.GetValue(f))
                 WaitFor(Function() f.objUpdate.Text = "Updated all feeds with no errors. ")
+
+                INIDelete(Path.Combine(Folder, "Config.ini"), "Config", "CheckInterval")
+                objCount.SetValue(f, 1)
+                f.objUpdate.Text = ""
+                Handler(f, "tmrUpdateFeeds_Tick", EventArgs.Empty)
+                Assert.Equal(20, objCount.GetValue(f))
+                WaitFor(Function() f.objUpdate.Text = "Updated all feeds with no errors. ")
+                Forms.MainForm = Nothing
+                Forms.MainForm.Show()
+                Assert.Equal(20, objCount.GetValue(Forms.MainForm))
             End Sub)
     End Sub
 End Class

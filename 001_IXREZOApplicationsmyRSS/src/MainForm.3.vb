@@ -89,7 +89,7 @@ Partial Public Class MainForm
 
         KeyPreview = True
 
-        intUpdateTime = CInt(INIRead(Application.StartupPath & "\Config.ini", "Config", "CheckInterval", "Unknown"))
+        intUpdateTime = CInt(INIRead(Application.StartupPath & "\Config.ini", "Config", "CheckInterval", "20"))
 
         If INIRead(Application.StartupPath & "\Config.ini", "Config", "WindowState", "Unknown") = "Maximized" Then
             Me.WindowState = FormWindowState.Maximized

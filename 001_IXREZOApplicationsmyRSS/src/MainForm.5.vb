@@ -74,7 +74,7 @@ Partial Public Class MainForm
             t.Priority = ThreadPriority.Normal
             t.Start()
 
-            intUpdateTime = CInt(INIRead(Application.StartupPath & "\Config.ini", "Config", "CheckInterval", "Unknown"))
+            intUpdateTime = CInt(INIRead(Application.StartupPath & "\Config.ini", "Config", "CheckInterval", "20"))
         End If
         lblDate.Text = CStr(Now.Date)
     End Sub
