@@ -47,6 +47,11 @@ Public Class SettingsTests
                 Settings(f, Sub(d) d.chkOnStartup.Checked = False)
                 Assert.Equal("0", Config("Startup"))
                 Assert.Null(Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue("CKRss"))
+
+                INIDelete(Path.Combine(Folder, "Config.ini"), "Config", "Startup")
+                Settings(f, Sub(d) Assert.True(d.chkOnStartup.Checked))
+                Assert.Equal(Application.ExecutablePath, Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue("CKRss"))
+                Settings(f, Sub(d) d.chkOnStartup.Checked = False)
             End Sub)
     End Sub
 

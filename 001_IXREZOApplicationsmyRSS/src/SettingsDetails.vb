@@ -15,24 +15,24 @@ Public Class SettingsDetails
     End Sub
 
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
-        ' The entry is added only when the INI records "0". A missing key reads "Unknown", so no
-        ' registry write happens.
-        If chkOnStartup.Checked = True And INI_Function.INIRead(Application.StartupPath + "\Config.ini", "Config", "Startup", "Unknown") = "0" Then
+        ' The entry is added only when the INI records "0". A missing key reads as "0", since no
+        ' entry has been added yet.
+        If chkOnStartup.Checked = True And INI_Function.INIRead(Application.StartupPath + "\Config.ini", "Config", "Startup", "0") = "0" Then
             Try
-                Dim regKey As RegistryKey
                 ' The machine-wide Run key is tried first. If that open or write throws, the
                 ' per-user Run key is tried instead.
-                regKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-                regKey.SetValue("CKRss", Application.ExecutablePath)
+                Using regKey As RegistryKey = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+                    regKey.SetValue("CKRss", Application.ExecutablePath)
+                End Using
                 ' The INI flag is written only after a registry write succeeds, so it tracks
                 ' whether the entry was added.
                 INI_Function.INIWrite(Application.StartupPath + "\Config.ini", "Config", "Startup", "1")
 
             Catch
                 Try
-                    Dim regKey As RegistryKey
-                    regKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-                    regKey.SetValue("CKRss", Application.ExecutablePath)
+                    Using regKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+                        regKey.SetValue("CKRss", Application.ExecutablePath)
+                    End Using
                     INI_Function.INIWrite(Application.StartupPath + "\Config.ini", "Config", "Startup", "1")
 
                 Catch
@@ -44,18 +44,18 @@ Public Class SettingsDetails
         ' Removal runs only when the INI records "1".
         If chkOnStartup.Checked = False And INI_Function.INIRead(Application.StartupPath + "\Config.ini", "Config", "Startup", "Unknown") = "1" Then
             Try
-                Dim regKey As RegistryKey
-                regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-                ' DeleteValue throws if the value is absent here, which sends control to the
-                ' per-user key.
-                regKey.DeleteValue("CKRss")
+                Using regKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    ' DeleteValue throws if the value is absent here, which sends control to the
+                    ' per-user key.
+                    regKey.DeleteValue("CKRss")
+                End Using
                 INI_Function.INIWrite(Application.StartupPath + "\Config.ini", "Config", "Startup", "0")
 
             Catch ex As Exception
                 Try
-                    Dim regKey As RegistryKey
-                    regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-                    regKey.DeleteValue("CKRss")
+                    Using regKey As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                        regKey.DeleteValue("CKRss")
+                    End Using
                     INI_Function.INIWrite(Application.StartupPath + "\Config.ini", "Config", "Startup", "0")
                 Catch
                     MsgBox("Failed to remove CK RssClient from startup.", MsgBoxStyle.Critical)
