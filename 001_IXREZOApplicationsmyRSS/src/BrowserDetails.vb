@@ -24,7 +24,7 @@ Public Class BrowserDetails
     With objBrowserProgress
       ' Maximum is set before Value so the new Value is checked against the new range.
       .Maximum = CInt(e.MaximumProgress)
-      .Value = CInt(e.CurrentProgress)
+      .Value = CInt(Math.Max(0, Math.Min(e.CurrentProgress, e.MaximumProgress)))
     End With
   End Sub
 

@@ -108,7 +108,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub Form1_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
-        If bolLocationLoad = False And Me.WindowState = FormWindowState.Normal Or Me.WindowState = FormWindowState.Maximized Then
+        If bolLocationLoad = False And (Me.WindowState = FormWindowState.Normal Or Me.WindowState = FormWindowState.Maximized) Then
             INIWrite(Application.StartupPath & "\Config.ini", "Config", "X", Me.Location.X.ToString)
             INIWrite(Application.StartupPath & "\Config.ini", "Config", "Y", Me.Location.Y.ToString)
         End If
@@ -320,7 +320,7 @@ Partial Public Class MainForm
         Loop
 
         objFeedsList.SetSelected(0, True)
-        objItemsCount.Text = "RSS Items Count: " & i - 1
+        objItemsCount.Text = "RSS Items Count: " & objFeedsList.Items.Count
     End Sub
     Public Sub RefreshCombo()
         On Error Resume Next

@@ -8,9 +8,9 @@ Public Class ProxyXmlUrlResolver
     Public Proxy As IWebProxy = WebProxy.GetDefaultProxy()
 
     Public Overrides Function GetEntity(ByVal absoluteUri As Uri, ByVal role As String, ByVal ofObjectToReturn As Type) As Object
-        Dim objWebRequest As HttpWebRequest
+        Dim objWebRequest As WebRequest
 
-        objWebRequest = CType(WebRequest.Create(absoluteUri), HttpWebRequest)
+        objWebRequest = WebRequest.Create(absoluteUri)
         objWebRequest.Proxy = Proxy
 
         Return objWebRequest.GetResponse().GetResponseStream()
