@@ -22,8 +22,11 @@ Public Class StartTests
                 Next
                 Forms.MainForm = Nothing
                 Dim f As MainForm = Forms.MainForm
+                Dim objThreads As New List(Of Threading.Thread)
+                AddHandler f.objUpdate.TextChanged, Sub() objThreads.Add(Threading.Thread.CurrentThread)
                 f.Show()
                 WaitFor(Function() f.objUpdate.Text.StartsWith("Updated") OrElse f.objUpdate.Text.StartsWith("Unknown"))
+                Assert.All(objThreads, Sub(t) Assert.Same(objThread, t))
                 Assert.DoesNotContain("[]", Ini("Index.ini"))
                 Assert.Equal("Updated all feeds with no errors. ", f.objUpdate.Text)
                 Assert.Equal({"One", "Three", "Two"}, f.objFeedsList.Items.Cast(Of String))

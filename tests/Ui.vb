@@ -17,17 +17,28 @@ Public Module Ui
     Public Sub Run(ByVal action As Action)
         If objHost Is Nothing Then
             Dim objReady As New ManualResetEvent(False)
+            Dim objStartError As Exception = Nothing
             objThread = New Thread(Sub()
-                                    objHost = New Control
-                                    objHost.CreateControl()
-                                    tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 150, .Enabled = True}
-                                    objReady.Set()
-                                    Application.Run()
+                                    Try
+                                        objHost = New Control
+                                        objHost.CreateControl()
+                                        tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 150, .Enabled = True}
+                                    Catch ex As Exception
+                                        objStartError = ex
+                                    Finally
+                                        objReady.Set()
+                                    End Try
+                                    If objStartError Is Nothing Then Application.Run()
                                 End Sub)
             objThread.IsBackground = True
             objThread.SetApartmentState(ApartmentState.STA)
             objThread.Start()
             objReady.WaitOne()
+            'A window thread that cannot start (no display) fails the test instead of leaving it waiting
+            If objStartError IsNot Nothing Then
+                objHost = Nothing
+                Throw New Exception("The window thread could not start: " & objStartError.GetBaseException().Message, objStartError)
+            End If
         End If
         Dim objError As Exception = Nothing
         objHost.Invoke(New MethodInvoker(Sub()

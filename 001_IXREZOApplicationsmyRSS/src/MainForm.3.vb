@@ -76,11 +76,7 @@ Partial Public Class MainForm
         objNull = False
 
         If INIRead(Application.StartupPath & "\Config.ini", "Config", "UpdateFeedsOnLoad", "Unknown") = "1" Then
-            Dim file_thread As Thread
-            file_thread = New Thread(AddressOf UpdateFeeds)
-            file_thread.IsBackground = True
-            file_thread.Priority = ThreadPriority.Normal
-            file_thread.Start()
+            Me.BeginInvoke(New UpdateFeedsDelegate(AddressOf UpdateFeeds))
         Else
             RefreshFeeds()
         End If
