@@ -13,7 +13,7 @@ Partial Public Class MainForm
     ''' window always closes; otherwise the setting decides between prompting, hiding to the tray or
     ''' closing at once.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Closing form action goes here
         Me.Cursor = Cursors.WaitCursor
 

@@ -32,7 +32,7 @@ Partial Public Class MainForm
     Friend WithEvents objTrayContext As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuTrayContextRestore As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTrayContextExit As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuTrayContextUpadteAllFeeds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTrayContextUpdateAllFeeds As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents objFeedBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents objFeedsList As System.Windows.Forms.ListBox

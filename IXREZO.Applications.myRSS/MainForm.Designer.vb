@@ -35,8 +35,8 @@ Partial Class MainForm
         Me.FavouritesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuOpenLink = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDeleteLink = New System.Windows.Forms.ToolStripMenuItem
-        Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SettingsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuTools = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSettings = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem21 = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDonate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem
@@ -46,7 +46,7 @@ Partial Class MainForm
         Me.objTrayContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuTrayContextRestore = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator
-        Me.mnuTrayContextUpadteAllFeeds = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuTrayContextUpdateAllFeeds = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
         Me.mnuTrayContextExit = New System.Windows.Forms.ToolStripMenuItem
         Me.objFeedsList = New System.Windows.Forms.ListBox
@@ -197,7 +197,7 @@ Partial Class MainForm
         'objMenu
         '
         Me.objMenu.GripStyle = System.Windows.Forms.ToolStripGripStyle.Visible
-        Me.objMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem6, Me.ToolStripMenuItem7, Me.ToolStripMenuItem10, Me.FavouritesToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.ToolStripMenuItem21})
+        Me.objMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem6, Me.ToolStripMenuItem7, Me.ToolStripMenuItem10, Me.FavouritesToolStripMenuItem, Me.mnuTools, Me.ToolStripMenuItem21})
         Me.objMenu.Location = New System.Drawing.Point(0, 0)
         Me.objMenu.Name = "objMenu"
         Me.objMenu.Padding = New System.Windows.Forms.Padding(2, 0, 0, 0)
@@ -337,19 +337,19 @@ Partial Class MainForm
         Me.mnuDeleteLink.Size = New System.Drawing.Size(137, 22)
         Me.mnuDeleteLink.Text = "&Delete Link"
         '
-        'SettingsToolStripMenuItem
+        'mnuTools
         '
-        Me.SettingsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsToolStripMenuItem1})
-        Me.SettingsToolStripMenuItem.Name = "SettingsToolStripMenuItem"
-        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(44, 24)
-        Me.SettingsToolStripMenuItem.Text = "&Tools"
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSettings})
+        Me.mnuTools.Name = "mnuTools"
+        Me.mnuTools.Size = New System.Drawing.Size(44, 24)
+        Me.mnuTools.Text = "&Tools"
         '
-        'SettingsToolStripMenuItem1
+        'mnuSettings
         '
-        Me.SettingsToolStripMenuItem1.Image = CType(resources.GetObject("SettingsToolStripMenuItem1.Image"), System.Drawing.Image)
-        Me.SettingsToolStripMenuItem1.Name = "SettingsToolStripMenuItem1"
-        Me.SettingsToolStripMenuItem1.Size = New System.Drawing.Size(124, 22)
-        Me.SettingsToolStripMenuItem1.Text = "&Settings"
+        Me.mnuSettings.Image = CType(resources.GetObject("mnuSettings.Image"), System.Drawing.Image)
+        Me.mnuSettings.Name = "mnuSettings"
+        Me.mnuSettings.Size = New System.Drawing.Size(124, 22)
+        Me.mnuSettings.Text = "&Settings"
         '
         'ToolStripMenuItem21
         '
@@ -392,7 +392,7 @@ Partial Class MainForm
         '
         'objTrayContext
         '
-        Me.objTrayContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTrayContextRestore, Me.ToolStripSeparator8, Me.mnuTrayContextUpadteAllFeeds, Me.ToolStripSeparator4, Me.mnuTrayContextExit})
+        Me.objTrayContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTrayContextRestore, Me.ToolStripSeparator8, Me.mnuTrayContextUpdateAllFeeds, Me.ToolStripSeparator4, Me.mnuTrayContextExit})
         Me.objTrayContext.Name = "ContextMenuStrip2"
         Me.objTrayContext.Size = New System.Drawing.Size(167, 82)
         '
@@ -408,12 +408,12 @@ Partial Class MainForm
         Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
         Me.ToolStripSeparator8.Size = New System.Drawing.Size(163, 6)
         '
-        'mnuTrayContextUpadteAllFeeds
+        'mnuTrayContextUpdateAllFeeds
         '
-        Me.mnuTrayContextUpadteAllFeeds.Image = CType(resources.GetObject("mnuTrayContextUpadteAllFeeds.Image"), System.Drawing.Image)
-        Me.mnuTrayContextUpadteAllFeeds.Name = "mnuTrayContextUpadteAllFeeds"
-        Me.mnuTrayContextUpadteAllFeeds.Size = New System.Drawing.Size(166, 22)
-        Me.mnuTrayContextUpadteAllFeeds.Text = "&Update All Feeds"
+        Me.mnuTrayContextUpdateAllFeeds.Image = CType(resources.GetObject("mnuTrayContextUpdateAllFeeds.Image"), System.Drawing.Image)
+        Me.mnuTrayContextUpdateAllFeeds.Name = "mnuTrayContextUpdateAllFeeds"
+        Me.mnuTrayContextUpdateAllFeeds.Size = New System.Drawing.Size(166, 22)
+        Me.mnuTrayContextUpdateAllFeeds.Text = "&Update All Feeds"
         '
         'ToolStripSeparator4
         '

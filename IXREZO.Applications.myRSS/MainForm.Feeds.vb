@@ -21,7 +21,7 @@ Partial Public Class MainForm
     'Declaring ini strings
 
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.AppStarting
 
         Dim objNewTab As New TabStripItem
@@ -103,14 +103,14 @@ Partial Public Class MainForm
         Application.DoEvents()
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub Form1_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
+    Private Sub MainForm_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
         If bolLocationLoad = False And (Me.WindowState = FormWindowState.Normal Or Me.WindowState = FormWindowState.Maximized) Then
             INIWrite(Application.StartupPath & "\Config.ini", "Config", "X", Me.Location.X.ToString)
             INIWrite(Application.StartupPath & "\Config.ini", "Config", "Y", Me.Location.Y.ToString)
         End If
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.WindowState = FormWindowState.Minimized Then
             If INIRead(Application.StartupPath & "\Config.ini", "Config", "OnMinimize", "Unknown") = "SysTray" Then
                 Me.Hide()
@@ -119,13 +119,13 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextUpdateFeed.Click
+    Private Sub mnuOptionsContextUpdateFeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextUpdateFeed.Click
         Me.Cursor = Cursors.WaitCursor
         UpdateFeed()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Cursor = Cursors.WaitCursor
         Dim objAnswer As DialogResult
         objAnswer = MessageBox.Show("Are you sure you want to exit?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -136,31 +136,31 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewGroup.Click
+    Private Sub mnuNewGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewGroup.Click
         Me.Cursor = Cursors.WaitCursor
         NewGroup()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditGroup.Click
+    Private Sub mnuEditGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditGroup.Click
         Me.Cursor = Cursors.WaitCursor
         EditGroup()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteGroup.Click
+    Private Sub mnuDeleteGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteGroup.Click
         Me.Cursor = Cursors.WaitCursor
         DeleteGroup()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCheckFeed.Click
+    Private Sub mnuCheckFeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCheckFeed.Click
         Me.Cursor = Cursors.WaitCursor
         UpdateFeed()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCheckAllFeeds.Click
+    Private Sub mnuCheckAllFeeds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCheckAllFeeds.Click
         Me.Cursor = Cursors.WaitCursor
         Dim file_thread As Thread
         file_thread = New Thread(AddressOf UpdateFeeds)
@@ -170,25 +170,25 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditFeed.Click
+    Private Sub mnuEditFeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEditFeed.Click
         Me.Cursor = Cursors.WaitCursor
         EditFeed()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteFeed.Click
+    Private Sub mnuDeleteFeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeleteFeed.Click
         Me.Cursor = Cursors.WaitCursor
         DeleteFeed()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeedProperties.Click
+    Private Sub mnuFeedProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeedProperties.Click
         Me.Cursor = Cursors.WaitCursor
         FeedProperties()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewFeed.Click
+    Private Sub mnuNewFeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewFeed.Click
         Me.Cursor = Cursors.WaitCursor
         Dim objNewFeed As New NewFeedDetails
         objNewFeed.ShowDialog(Me)
@@ -196,7 +196,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrayContextExit.Click
+    Private Sub mnuTrayContextExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrayContextExit.Click
         Me.Cursor = Cursors.WaitCursor
         Dim objAnswer As DialogResult
         objAnswer = MessageBox.Show("Are you sure you want to exit?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -207,7 +207,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub UpdateFeedsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrayContextUpadteAllFeeds.Click
+    Private Sub mnuTrayContextUpdateAllFeeds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrayContextUpdateAllFeeds.Click
         Me.Cursor = Cursors.WaitCursor
         Dim file_thread As Thread
         file_thread = New Thread(AddressOf UpdateFeeds)
@@ -217,7 +217,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub RestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrayContextRestore.Click
+    Private Sub mnuTrayContextRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrayContextRestore.Click
         Me.Cursor = Cursors.WaitCursor
         Me.Show()
         objTray.Visible = False
@@ -225,7 +225,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
         Me.Cursor = Cursors.WaitCursor
         Dim objAbout As New AboutDetails
         objAbout.ShowDialog(Me)
@@ -233,7 +233,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextUpdateAllFeeds.Click
+    Private Sub mnuOptionsContextUpdateAllFeeds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextUpdateAllFeeds.Click
         Me.Cursor = Cursors.WaitCursor
         Dim file_thread As Thread
         file_thread = New Thread(AddressOf UpdateFeeds)
@@ -243,27 +243,27 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextEdit.Click
+    Private Sub mnuOptionsContextEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextEdit.Click
         Me.Cursor = Cursors.WaitCursor
         EditFeed()
         Me.Cursor = Cursors.Default
     End Sub
 
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextProperties.Click
+    Private Sub mnuOptionsContextProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextProperties.Click
         Me.Cursor = Cursors.WaitCursor
         FeedProperties()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextDelete.Click
+    Private Sub mnuOptionsContextDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptionsContextDelete.Click
         Me.Cursor = Cursors.WaitCursor
         DeleteFeed()
         Me.Cursor = Cursors.Default
     End Sub
 
 
-    Private Sub WebBrowser1_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles objFeedBrowser.Navigating
+    Private Sub objFeedBrowser_Navigating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles objFeedBrowser.Navigating
         Me.Cursor = Cursors.WaitCursor
 
 

@@ -210,7 +210,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles objTray.MouseDoubleClick
+    Private Sub objTray_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles objTray.MouseDoubleClick
         Cursor = Cursors.WaitCursor
         Me.Show()
         Me.WindowState = FormWindowState.Maximized
@@ -218,7 +218,7 @@ Partial Public Class MainForm
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub NotifyIcon1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles objTray.MouseDown
+    Private Sub objTray_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles objTray.MouseDown
         Cursor = Cursors.WaitCursor
         If e.Button = MouseButtons.Right Then
             objTrayContext.Show(MousePosition)
@@ -232,7 +232,7 @@ Partial Public Class MainForm
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles objFeedsList.MouseDown
+    Private Sub objFeedsList_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles objFeedsList.MouseDown
         Cursor = Cursors.WaitCursor
         Dim index As Integer
 
@@ -268,7 +268,7 @@ Partial Public Class MainForm
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub fclsAddNewCust_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub MainForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Cursor = Cursors.WaitCursor
         Select Case e.KeyCode
             Case Keys.F5
@@ -282,7 +282,7 @@ Partial Public Class MainForm
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripMenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp.Click
+    Private Sub mnuHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp.Click
         Cursor = Cursors.WaitCursor
         MessageBox.Show("Coming soon! ", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Cursor = Cursors.Default
@@ -365,7 +365,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles objGroupSelector.SelectedIndexChanged
+    Private Sub objGroupSelector_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles objGroupSelector.SelectedIndexChanged
         Me.Cursor = Cursors.WaitCursor
         RefreshFeeds()
         Me.Cursor = Cursors.Default
@@ -464,19 +464,19 @@ Partial Public Class MainForm
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub DeleteLinkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContextDeleteLink.Click
+    Private Sub mnuContextDeleteLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContextDeleteLink.Click
         Cursor = Cursors.WaitCursor
         RemoveLink()
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenLinkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContextOpenLink.Click
+    Private Sub mnuContextOpenLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContextOpenLink.Click
         Cursor = Cursors.WaitCursor
         VisitLink()
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub SettingsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem1.Click
+    Private Sub mnuSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSettings.Click
         Cursor = Cursors.WaitCursor
         Dim mySettingsForm As New SettingsDetails
         mySettingsForm.ShowDialog(Me)

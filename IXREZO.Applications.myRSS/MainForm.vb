@@ -75,8 +75,8 @@ Partial Public Class MainForm
     Friend WithEvents mnuContextDeleteLink As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents objFeedPanel As System.Windows.Forms.Panel
     Friend WithEvents objTabFeed As IXREZO.Framework.Components.Controls.Windows.Forms.TabStripItem
-    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SettingsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSettings As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuBackup As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents objSaveFileDialog As System.Windows.Forms.SaveFileDialog
     Friend WithEvents mnuRestoreBackup As System.Windows.Forms.ToolStripMenuItem

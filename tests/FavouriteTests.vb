@@ -24,9 +24,9 @@ Public Class FavouriteTests
                 f.objNewsList.Items(0).Selected = True
                 Handler(f, "objNewsList_Click", EventArgs.Empty)
                 Dim strLink As String = Text.RegularExpressions.Regex.Match(Ini("TempRss.html"), "href=""(rss://[^""]*)""").Groups(1).Value
-                Handler(f, "WebBrowser1_Navigating", New WebBrowserNavigatingEventArgs(New Uri(Path.Combine(Folder, "TempRss.html")), ""))
+                Handler(f, "objFeedBrowser_Navigating", New WebBrowserNavigatingEventArgs(New Uri(Path.Combine(Folder, "TempRss.html")), ""))
                 Dim e As New WebBrowserNavigatingEventArgs(New Uri(strLink), "")
-                Handler(f, "WebBrowser1_Navigating", e)
+                Handler(f, "objFeedBrowser_Navigating", e)
                 Assert.True(e.Cancel)
                 Assert.Equal("http://127.0.0.1/good", INIRead(Path.Combine(Folder, "Links.ini"), "Good read", "Address"))
                 Assert.Equal("Good read", INIRead(Path.Combine(Folder, "Links.ini"), "Good read", "Title"))

@@ -17,7 +17,7 @@ Public Class FeedTests
     Private Sub Click(ByVal f As MainForm, ByVal strFeed As String)
         f.objFeedsList.SelectedItem = strFeed
         Dim objBounds As Drawing.Rectangle = f.objFeedsList.GetItemRectangle(f.objFeedsList.SelectedIndex)
-        Handler(f, "ListBox1_MouseDown", New MouseEventArgs(MouseButtons.Left, 1, objBounds.X + 2, objBounds.Y + 2, 0))
+        Handler(f, "objFeedsList_MouseDown", New MouseEventArgs(MouseButtons.Left, 1, objBounds.X + 2, objBounds.Y + 2, 0))
     End Sub
 
     <Fact>

@@ -59,7 +59,7 @@ Public Class HelpTests
                 Assert.Equal("Coming soon! ", LastMessage)
                 LastMessage = Nothing
                 Answer(Reply(DialogResult.OK))
-                Handler(f, "fclsAddNewCust_KeyDown", New KeyEventArgs(Keys.F1))
+                Handler(f, "MainForm_KeyDown", New KeyEventArgs(Keys.F1))
                 Assert.Equal("Coming soon! ", LastMessage)
             End Sub)
     End Sub

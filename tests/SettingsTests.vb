@@ -8,7 +8,7 @@ Public Class SettingsTests
                    change(CType(d, SettingsDetails))
                    If bolOk Then CType(d, SettingsDetails).cmdOk.PerformClick() Else CType(d, SettingsDetails).cmdCancel.PerformClick()
                End Sub, Reply(DialogResult.OK))
-        f.SettingsToolStripMenuItem1.PerformClick()
+        f.mnuSettings.PerformClick()
     End Sub
 
     Private Function Config(ByVal strKey As String) As String

@@ -33,7 +33,7 @@ Public Class WindowTests
                 Assert.True(f.Visible)
                 Assert.False(f.objTray.Visible)
                 f.Close()
-                Handler(f, "NotifyIcon1_MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+                Handler(f, "objTray_MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
                 Assert.True(f.Visible)
                 Assert.False(f.objTray.Visible)
 
