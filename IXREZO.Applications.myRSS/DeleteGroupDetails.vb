@@ -40,7 +40,6 @@ Public Class DeleteGroupDetails
         Me.Cursor = Cursors.WaitCursor
 
         i = 0
-        Dim objOwnerForm As MainForm = CType(Me.Owner, MainForm)
 
         MainForm.IniWriteable()
 

@@ -1,7 +1,5 @@
 Imports System.Windows.Forms
 
-Imports IXREZO.Framework.Components.IBase
-
 ''' <summary>
 ''' Dockable window titled "Favorites"; its designer file holds all setup.
 ''' </summary>

@@ -1,8 +1,6 @@
 Option Compare Text
 
-Imports Wunnell.IO.wIniFile
 Imports IXREZO.Framework.Components.Controls
-Imports IXREZO.Framework.Components.Controls.Docking
 Imports IXREZO.Framework.Components.Controls.Windows.Forms
 
 Partial Public Class MainForm
@@ -22,21 +20,18 @@ Partial Public Class MainForm
             ' the match case-insensitive, so "prompt" also matches. A missing key gives "Unknown",
             ' which matches neither branch, so the form simply closes.
             If INIRead(Application.StartupPath & "\Config.ini", "Config", "OnExit", "Unknown") = "Prompt" Then
-                ' MessageBox.Show returns a DialogResult; storing it in an Integer lets the cases
-                ' below compare its numeric value.
-                Dim Ans As Integer
+                Dim Ans As DialogResult
                 Ans = MessageBox.Show("Are you sure you want to exit?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
                 Select Case Ans
-                    ' 7 is DialogResult.No and 6 is DialogResult.Yes. Any other result ends the
-                    ' Select and the close goes ahead.
-                    Case 7
+                    ' Any other result ends the Select and the close goes ahead.
+                    Case DialogResult.No
                         'User has chosen "No" to exit, so cancel the closure event.
                         e.Cancel = True
                         ' The wait cursor was set on entry, so every early exit must put it back.
                         Me.Cursor = Cursors.Default
                         Exit Sub
-                    Case 6
+                    Case DialogResult.Yes
                         'User has chosen "Yes" to exit, so begin the closure sequence
                         objTray.Visible = False
                         If Me.WindowState = FormWindowState.Minimized Then

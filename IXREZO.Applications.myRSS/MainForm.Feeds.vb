@@ -5,7 +5,6 @@ Imports IXREZO.Framework.Components
 Imports IXREZO.Framework.Components.Controls.Windows.Forms
 Imports IXREZO.Framework.Components.Controls
 Imports System.Net
-Imports IXREZO.Framework.Extensions.Web
 Imports System.IO
 Imports System.Threading
 Imports System.Net.Sockets

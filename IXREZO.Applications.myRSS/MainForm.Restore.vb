@@ -3,7 +3,6 @@ Imports System.Xml, System.Threading
 Imports System.IO, System.Net
 
 
-Imports IXREZO.Framework.Components.Base.BasicsForm
 Imports IXREZO.Framework.Components.Base.IBase
 Imports IXREZO.Framework.Components.Controls.Windows.Forms
 
@@ -103,9 +102,6 @@ Partial Public Class MainForm
         System.Diagnostics.Process.Start("http://www.feedreader.example?page=donate.php")
     End Sub
 
-#End Region
-
-#Region "Variables from MainForm.Designer"
 #End Region
 
 End Class

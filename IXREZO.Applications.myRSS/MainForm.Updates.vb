@@ -10,7 +10,6 @@ Imports System.Collections.Generic
 Imports IXREZO.Framework.Components.Controls.Windows.Forms
 Imports IXREZO.Framework.Components.Controls.Windows.Forms.TabStrip
 Imports Wunnell.IO
-Imports IXREZO.Framework.Components.Controls.Windows.Forms.ModernTaskBar
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -272,10 +271,10 @@ Partial Public Class MainForm
         Cursor = Cursors.WaitCursor
         Select Case e.KeyCode
             Case Keys.F5
-                Dim UpdateFeed As New Thread(AddressOf UpdateFeeds)
-                UpdateFeed.IsBackground = True
-                UpdateFeed.Priority = ThreadPriority.Normal
-                UpdateFeed.Start()
+                Dim file_thread As New Thread(AddressOf UpdateFeeds)
+                file_thread.IsBackground = True
+                file_thread.Priority = ThreadPriority.Normal
+                file_thread.Start()
             Case Keys.F1
                 MessageBox.Show("Coming soon! ", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Select
